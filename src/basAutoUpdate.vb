@@ -1,0 +1,108 @@
+Imports System.Net
+Imports System.Text
+Imports System.IO
+
+Module basAutoUpdate
+    Public strUpdateURL As String
+    Public strUpdate_Version As String
+
+    Function Auto_Update() As Integer
+        Dim flgUpdate As Boolean = False
+        Dim IntRet As Integer = 0
+
+        flgUpdate = False
+        Auto_Update = 0
+        Try
+            flgUpdate = Check_Update()
+            If flgUpdate = True Then
+                If MessageBox.Show("最新版 " & strUpdate_Version & "に更新しますか？", "更新確認", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
+                    IntRet = Download_Update_File()
+                    If IntRet = 0 Then
+                        Application.Restart()
+                    End If
+                End If
+            Else
+                MessageBox.Show("最新のバージョンです。", "更新版なし", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                Auto_Update = 0
+            End If
+        Catch ex As Exception
+            Auto_Update = 1
+        End Try
+    End Function
+
+    Public Function Check_Update() As Boolean
+        Dim strHTML As String
+        Dim intResult As Integer
+        Dim strCurrent_Version As String = ""
+        Dim strUpdate_Version As String = String.Format("Ver-{0}", My.Application.Info.Version.ToString)
+        Dim strEndMark As Integer
+
+        intResult = 0
+        strEndMark = 0
+
+        Check_Update = False
+
+        Try
+            'HTML取得   
+            Dim client As New WebClient
+            client.Encoding = Encoding.GetEncoding(932)
+            strHTML = client.DownloadString(basAutoUpdate.strUpdateURL)
+            client.Dispose()
+
+            '文字列を検索し、開始位置を返す。２つ目の引数で開始位置を指定している。  
+            intResult = strHTML.IndexOf("Ver-", 0)
+            If intResult <> 0 Then
+                strEndMark = strHTML.IndexOf(" は", intResult)
+                strCurrent_Version = strHTML.Substring(intResult, strEndMark - intResult)
+            End If
+
+            If strCurrent_Version <> strUpdate_Version Then
+                Check_Update = True
+                basAutoUpdate.strUpdate_Version = strCurrent_Version
+            Else
+                Check_Update = False
+            End If
+        Catch ex As Exception
+            Check_Update = False
+        End Try
+
+    End Function
+
+    Public Function Download_Update_File() As Integer
+        Dim strAppPath As String
+        Dim strAppName As String
+        Dim strDLURL As String
+        Dim strDLFileName As String
+        Dim strErrMsg As String
+        Dim intRet As Integer = 0
+
+        strAppName = Get_AppExeName2()
+        strAppPath = Get_AppPath2() + "\"
+
+        strDLURL = basAutoUpdate.strUpdateURL.Replace(".html", ".exe")
+        strErrMsg = ""
+        intRet = 0
+        Try
+            If File_Found(strAppPath & strAppName & ".old") = True Then
+                File.Delete(strAppPath & strAppName & ".old")
+            End If
+
+            File.Move(strAppPath & strAppName & ".exe", strAppPath & strAppName & ".old")
+
+            strErrMsg = DownLoadFile_VBOnly(strDLURL, strAppPath & strAppName & ".exe")
+
+            If strErrMsg.Length = 0 Then
+                intRet = 0
+            Else
+                File.Move(strAppPath & strAppName & ".old", strAppPath & strAppName & ".exe")
+
+                MessageBox.Show(strErrMsg, "エラー発生", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                intRet = 1
+            End If
+        Catch ex As Exception
+            intRet = 1
+        End Try
+
+        Download_Update_File = intRet
+    End Function
+End Module
