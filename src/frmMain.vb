@@ -126,9 +126,9 @@ Public Class frmMain
             If Me.cmbSGainyu.Text.Length > 0 Then
                 ' nyugaikbn '2' is outpatient and '1' is inpatient, the same mapping Set_Data uses
                 ' for column 0.
-                If Me.cmbSGainyu.Text = "外来" Then
+                If Me.cmbSGainyu.Text = "外来のみ" Then
                     strSQL4 = strSQL4 & " AND nyugaikbn='2'"
-                ElseIf Me.cmbSGainyu.Text = "入院" Then
+                ElseIf Me.cmbSGainyu.Text = "入院のみ" Then
                     strSQL4 = strSQL4 & " AND nyugaikbn='1'"
                 End If
             End If
@@ -258,7 +258,7 @@ Public Class frmMain
             'ORCA_DB連携設定データの取得
             intRtn = Get_Sys_ORCA2()
 
-            Me.mnuHelpManual.Enabled = File.Exists(Get_AppPath() & "\manual.pdf")
+            Me.mnuHelpManual.Enabled = File.Exists(Get_AppPath2() & "\manual.pdf")
 
             '対象年月初期値
             Me.txtSMonth.Value = System.DateTime.Today

@@ -25,7 +25,7 @@ Partial Class frmOption
         Me.GroupBox1 = New System.Windows.Forms.GroupBox
         Me.chkTokumei = New System.Windows.Forms.CheckBox
         Me.Label1 = New System.Windows.Forms.Label
-        Me.cmbPrinter = New WakoCombBoxEx.WakoComboBoxEx
+        Me.cmbPrinter = New GarrolioCombBoxEx.GarrolioComboBoxEx
         Me.cmdOK = New System.Windows.Forms.Button
         Me.cmdCancel = New System.Windows.Forms.Button
         Me.GroupBox1.SuspendLayout()
@@ -110,7 +110,7 @@ Partial Class frmOption
 
     End Sub
     Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
-    Friend WithEvents cmbPrinter As WakoCombBoxEx.WakoComboBoxEx
+    Friend WithEvents cmbPrinter As GarrolioCombBoxEx.GarrolioComboBoxEx
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents chkTokumei As System.Windows.Forms.CheckBox
     Friend WithEvents cmdOK As System.Windows.Forms.Button
