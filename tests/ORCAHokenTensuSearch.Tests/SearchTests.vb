@@ -56,6 +56,17 @@ Public Class SearchTests
             frm.txtSHoken1.Text = ""
             frm.cmdSearch.PerformClick()
             Assert.Equal(2, frm.dgvData.Rows.Count)
+
+            ' A query that fails ends in Set_Data's error message.
+            Dim strCaption As String = ""
+            NpgsqlConn.Close()
+            frm.txtSMonth.Value = #1/15/2099#
+            Answer(Of Form)(Sub(box)
+                                strCaption = box.Text
+                                box.Close()
+                            End Sub, "MessageBoxForm")
+            frm.cmdSearch.PerformClick()
+            Assert.Equal("エラー発生", strCaption)
         Finally
             strTokumeiMode = "0"
             Close_Main(frm)
