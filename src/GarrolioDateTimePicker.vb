@@ -1,7 +1,7 @@
 Namespace GarrolioDateTimePicker
     ''' <summary>
     ''' A DateTimePicker that can be blank: Value = Nothing leaves it empty with Text "", and setting a
-    ''' date, or the user picking one, shows it again in its CustomFormat.
+    ''' date, or the user opening the calendar to pick one, shows it again in its CustomFormat.
     ''' </summary>
     Public Class GarrolioDateTimePicker
         Inherits System.Windows.Forms.DateTimePicker
@@ -19,6 +19,7 @@ Namespace GarrolioDateTimePicker
                     If Not blnBlank Then strFormat = MyBase.CustomFormat
                     blnBlank = True
                     MyBase.CustomFormat = " "
+                    Me.Invalidate()
                 Else
                     End_Blank()
                     MyBase.Value = value
@@ -40,6 +41,7 @@ Namespace GarrolioDateTimePicker
             If blnBlank Then
                 blnBlank = False
                 MyBase.CustomFormat = strFormat
+                Me.Invalidate()
             End If
         End Sub
 
@@ -48,9 +50,10 @@ Namespace GarrolioDateTimePicker
             MyBase.OnValueChanged(eventargs)
         End Sub
 
-        Protected Overrides Sub OnCloseUp(ByVal eventargs As System.EventArgs)
+        ' Opening the calendar to pick a date ends the blank state too, so that picking the date the
+        ' picker already holds, which raises no ValueChanged, still shows it.
+        Private Sub GarrolioDateTimePicker_DropDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.DropDown
             End_Blank()
-            MyBase.OnCloseUp(eventargs)
         End Sub
     End Class
 End Namespace
