@@ -5,6 +5,8 @@ Public Class SearchTests
         Dim frm As frmMain = Open_Main()
         Try
             Assert.Equal("保険点数検索 - 試用中", frm.Text)
+            strORCAIPAddress = "" : strORCAPassword = ""
+            Get_Sys_ORCA2()
             Assert.Equal("127.0.0.1", strORCAIPAddress)
             Assert.Equal("orca", strORCAPassword)
             Execute_Sql("INSERT INTO tbl_ptinf VALUES (900101,'ヤマダ','山田太郎','1','19500101','8600001','熊本市中央区','1-1','096-1'),(900102,'アベ','阿部花子','2','19600101','8600002','熊本市北区','2-2','096-2'),(900103,'イノウエ','井上一郎','1','19700101','8600003','熊本市東区','3-3','096-3')")
