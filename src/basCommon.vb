@@ -32,6 +32,15 @@ Module basCommon
         Return File.Exists(strPath)
     End Function
 
+    ''' <summary>Opens a document with the desktop's viewer: itself on Windows, elsewhere through xdg-open.</summary>
+    Public Sub Open_Document(ByVal strPath As String)
+        If Environment.OSVersion.Platform = PlatformID.Win32NT Then
+            Process.Start(strPath)
+        Else
+            Process.Start("xdg-open", """" & strPath.Replace("\", "/") & """")
+        End If
+    End Sub
+
     ''' <summary>Downloads strURL to strFile; returns "" on success, else the error's text.</summary>
     Public Function DownLoadFile_VBOnly(ByVal strURL As String, ByVal strFile As String) As String
         Try

@@ -317,7 +317,7 @@ Public Class frmMain
     Private Sub mnuHelpManual_Click(sender As Object, e As EventArgs) Handles mnuHelpManual.Click
 
         'pdfファイルを開く
-        System.Diagnostics.Process.Start(Get_AppPath2() & "\manual.pdf")
+        Open_Document(Get_AppPath2() & "\manual.pdf")
 
     End Sub
 

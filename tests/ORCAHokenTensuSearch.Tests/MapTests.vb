@@ -31,6 +31,34 @@ Public Class MapTests
     End Sub
 
     <Fact>
+    Public Sub Manual_Is_Handed_To_The_Desktops_Opener()
+        Directory.CreateDirectory(strFolder)
+        Dim strArgs As String = Path.Combine(strFolder, "opener.txt")
+        Dim strOpener As String = Path.Combine(strFolder, "xdg-open")
+        Dim strManual As String = Get_AppPath2() & "/manual.pdf"
+        Dim strPath As String = Environment.GetEnvironmentVariable("PATH")
+        File.Delete(strArgs)
+        File.WriteAllText(strOpener, "#!/bin/sh" & vbLf & "printf '%s' ""$*"" > '" & strArgs & "'" & vbLf)
+        Process.Start("chmod", "+x " & strOpener).WaitForExit()
+        File.WriteAllText(strManual, "%PDF-1.4")
+        Environment.SetEnvironmentVariable("PATH", strFolder & ":" & strPath)
+        Dim frm As frmMain = Open_Main()
+        Try
+            Assert.True(frm.mnuHelpManual.Enabled)
+            frm.mnuHelpManual.PerformClick()
+            For i As Integer = 1 To 50
+                If File.Exists(strArgs) AndAlso New FileInfo(strArgs).Length > 0 Then Exit For
+                Threading.Thread.Sleep(100)
+            Next
+            Assert.Equal(strManual, File.ReadAllText(strArgs))
+        Finally
+            Close_Main(frm)
+            File.Delete(strManual)
+            Environment.SetEnvironmentVariable("PATH", strPath)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub Map_Settings_Are_Saved_And_Shown_Again()
         intMapType = 1 : strMAPExeName = ""
         Answer(Of frmOptionMap)(Sub(f)
