@@ -3,14 +3,29 @@ Imports System.Text
 Public Class MapTests
     Private ReadOnly strFolder As String = Path.Combine(Path.GetTempPath(), "ORCAHokenTensuSearch.Tests")
 
+    ''' <summary>Writes an executable script strName in the test folder that records its arguments; returns its path.</summary>
+    Private Function Write_Recorder(ByVal strName As String) As String
+        Directory.CreateDirectory(strFolder)
+        Dim strScript As String = Path.Combine(strFolder, strName)
+        File.Delete(strScript & ".args")
+        File.WriteAllText(strScript, "#!/bin/sh" & vbLf & "printf '%s' ""$*"" > '" & strScript & ".args'" & vbLf)
+        Process.Start("chmod", "+x " & strScript).WaitForExit()
+        Return strScript
+    End Function
+
+    ''' <summary>Waits up to 5 seconds for the script to run; returns the arguments it recorded.</summary>
+    Private Function Recorded_Args(ByVal strScript As String) As String
+        Dim strArgs As String = strScript & ".args"
+        For i As Integer = 1 To 50
+            If File.Exists(strArgs) AndAlso New FileInfo(strArgs).Length > 0 Then Exit For
+            Threading.Thread.Sleep(100)
+        Next
+        Return File.ReadAllText(strArgs)
+    End Function
+
     <Fact>
     Public Sub Map_Starts_The_Program_With_The_Rows_Address()
-        Directory.CreateDirectory(strFolder)
-        Dim strArgs As String = Path.Combine(strFolder, "args.txt")
-        Dim strBrowser As String = Path.Combine(strFolder, "browser.sh")
-        File.Delete(strArgs)
-        File.WriteAllText(strBrowser, "#!/bin/sh" & vbLf & "printf '%s' ""$*"" > '" & strArgs & "'" & vbLf)
-        Process.Start("chmod", "+x " & strBrowser).WaitForExit()
+        Dim strBrowser As String = Write_Recorder("browser.sh")
         Dim frm As frmMain = Open_Main()
         Try
             Add_Claims(209903, 2)
@@ -20,11 +35,7 @@ Public Class MapTests
             strMAPExeName = strBrowser
             frm.dgvData.CurrentCell = frm.dgvData.Rows(1).Cells(0)
             frm.cmdMap.PerformClick()
-            For i As Integer = 1 To 50
-                If File.Exists(strArgs) AndAlso New FileInfo(strArgs).Length > 0 Then Exit For
-                Threading.Thread.Sleep(100)
-            Next
-            Assert.Equal(strGooglMap_Par & System.Web.HttpUtility.UrlEncode("熊本市1-1"), File.ReadAllText(strArgs))
+            Assert.Equal(strGooglMap_Par & System.Web.HttpUtility.UrlEncode("熊本市1-1"), Recorded_Args(strBrowser))
         Finally
             Close_Main(frm)
         End Try
@@ -32,25 +43,16 @@ Public Class MapTests
 
     <Fact>
     Public Sub Manual_Is_Handed_To_The_Desktops_Opener()
-        Directory.CreateDirectory(strFolder)
-        Dim strArgs As String = Path.Combine(strFolder, "opener.txt")
-        Dim strOpener As String = Path.Combine(strFolder, "xdg-open")
+        Dim strOpener As String = Write_Recorder("xdg-open")
         Dim strManual As String = Get_AppPath2() & "/manual.pdf"
         Dim strPath As String = Environment.GetEnvironmentVariable("PATH")
-        File.Delete(strArgs)
-        File.WriteAllText(strOpener, "#!/bin/sh" & vbLf & "printf '%s' ""$*"" > '" & strArgs & "'" & vbLf)
-        Process.Start("chmod", "+x " & strOpener).WaitForExit()
         File.WriteAllText(strManual, "%PDF-1.4")
         Environment.SetEnvironmentVariable("PATH", strFolder & ":" & strPath)
         Dim frm As frmMain = Open_Main()
         Try
             Assert.True(frm.mnuHelpManual.Enabled)
             frm.mnuHelpManual.PerformClick()
-            For i As Integer = 1 To 50
-                If File.Exists(strArgs) AndAlso New FileInfo(strArgs).Length > 0 Then Exit For
-                Threading.Thread.Sleep(100)
-            Next
-            Assert.Equal(strManual, File.ReadAllText(strArgs))
+            Assert.Equal(strManual, Recorded_Args(strOpener))
         Finally
             Close_Main(frm)
             File.Delete(strManual)
