@@ -5,6 +5,7 @@ Imports System.IO
 Module basAutoUpdate
     Public strUpdateURL As String
     Public strUpdate_Version As String
+    Public strUpdate_SHA256 As String
 
     Function Auto_Update() As Integer
         Dim flgUpdate As Boolean = False
@@ -26,6 +27,7 @@ Module basAutoUpdate
                 Auto_Update = 0
             End If
         Catch ex As Exception
+            MessageBox.Show(ex.Message, "エラー", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Auto_Update = 1
         End Try
     End Function
@@ -44,26 +46,30 @@ Module basAutoUpdate
 
         Try
             'HTML取得   
-            Dim client As New WebClient
-            client.Encoding = Encoding.GetEncoding(932)
-            strHTML = client.DownloadString(basAutoUpdate.strUpdateURL)
-            client.Dispose()
+            Using client As New WebClient
+                client.Encoding = Encoding.GetEncoding(932)
+                strHTML = client.DownloadString(basAutoUpdate.strUpdateURL)
+            End Using
 
             '文字列を検索し、開始位置を返す。２つ目の引数で開始位置を指定している。  
             intResult = strHTML.IndexOf("Ver-", 0)
-            If intResult <> 0 Then
+            If intResult >= 0 Then
                 strEndMark = strHTML.IndexOf(" は", intResult)
                 strCurrent_Version = strHTML.Substring(intResult, strEndMark - intResult)
+            Else
+                Throw New Exception("更新ページに版数がありません。")
             End If
 
             If strCurrent_Version <> strUpdate_Version Then
                 Check_Update = True
                 basAutoUpdate.strUpdate_Version = strCurrent_Version
+                '更新ファイルのSHA256（16進64桁）
+                basAutoUpdate.strUpdate_SHA256 = RegularExpressions.Regex.Match(strHTML, "SHA256:\s*([0-9A-Fa-f]{64})").Groups(1).Value
             Else
                 Check_Update = False
             End If
         Catch ex As Exception
-            Check_Update = False
+            Throw
         End Try
 
     End Function
@@ -90,10 +96,15 @@ Module basAutoUpdate
             File.Move(strAppPath & strAppName & ".exe", strAppPath & strAppName & ".old")
 
             strErrMsg = DownLoadFile_VBOnly(strDLURL, strAppPath & strAppName & ".exe")
+            '更新ページのSHA256と違うファイルは使わない
+            If strErrMsg.Length = 0 AndAlso String.Compare(Get_SHA256(strAppPath & strAppName & ".exe"), strUpdate_SHA256, True) <> 0 Then
+                strErrMsg = "更新ファイルが更新ページのSHA256と一致しません。"
+            End If
 
             If strErrMsg.Length = 0 Then
                 intRet = 0
             Else
+                File.Delete(strAppPath & strAppName & ".exe")
                 File.Move(strAppPath & strAppName & ".old", strAppPath & strAppName & ".exe")
 
                 MessageBox.Show(strErrMsg, "エラー発生", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -104,5 +115,11 @@ Module basAutoUpdate
         End Try
 
         Download_Update_File = intRet
+    End Function
+
+    Private Function Get_SHA256(ByVal strFile As String) As String
+        Using sha As System.Security.Cryptography.SHA256 = System.Security.Cryptography.SHA256.Create()
+            Get_SHA256 = BitConverter.ToString(sha.ComputeHash(File.ReadAllBytes(strFile))).Replace("-", "")
+        End Using
     End Function
 End Module

@@ -16,7 +16,8 @@ Module basMAP
         Dim strMap_addr As String
 
         If intMapType = 1 Then
-            strRet = strGooglMap_Par & strWAdd
+            strMap_addr = System.Web.HttpUtility.UrlEncode(strWAdd)
+            strRet = strGooglMap_Par & strMap_addr
         ElseIf intMapType = 2 Then
             strMap_addr = System.Web.HttpUtility.UrlEncode(strWAdd)
             strRet = strYahooMap_Par & strMap_addr & "&ac=&gc="
@@ -49,7 +50,7 @@ Module basMAP
 
         strINIPath = strINIPath & Get_AppExeName2() & ".ini"
 
-        intResult = GetPrivateProfileString("MAP", "Type", "0", strWork, strWork.Capacity, strINIPath)
+        intResult = GetPrivateProfileString("MAP", "Type", "1", strWork, strWork.Capacity, strINIPath)
         intMapType = Integer.Parse(strWork.ToString)
 
         intResult = GetPrivateProfileString("MAP", "EXEName", "", strWork, strWork.Capacity, strINIPath)
@@ -119,6 +120,8 @@ Module basMAP
 
         Catch ex As Exception
             Show_MAP = -1
+        Finally
+            ProcObj.Dispose()
         End Try
     End Function
 End Module

@@ -286,7 +286,7 @@ Public Class frmMain
 
         Catch ex As System.Exception
             'ORCAに接続できません
-            If ex.Message.IndexOf("接続の確立に失敗") > 0 Then
+            If ex.Message.IndexOf("接続の確立に失敗") >= 0 Then
                 MessageBox.Show("ORCAに接続できません。", "ORCA接続エラー", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 NpgsqlConnOpen = False
             Else
@@ -447,6 +447,7 @@ Public Class frmMain
                         End If
                         .Rows(iGyo).Cells(3).Value = strWork
 
+                        strWork = ""
                         If NpgsqlDataRdr("teisyutusaki").ToString = "1" Then
                             strWork = "社保"
                         ElseIf NpgsqlDataRdr("teisyutusaki").ToString = "2" Then

@@ -110,4 +110,34 @@ Public Class MapTests
         End Using
         Assert.Contains(strVersion, strShown)
     End Sub
+
+    <Fact>
+    Public Sub Update_Takes_Only_The_File_Whose_SHA256_The_Page_Gives()
+        Dim strExe As String = Get_AppPath2() & "/" & Get_AppExeName2() & ".exe"
+        Dim bytHost As Byte() = File.ReadAllBytes(strExe)
+        Dim strPage As String = Path.Combine(strFolder, "ORCA_HokenTensu_Search.html")
+        Directory.CreateDirectory(strFolder)
+        ' The SHA-256 of the ASCII text "update".
+        File.WriteAllText(strPage, "<p>最新版 Ver-99.0.0.0 は公開中です。 SHA256: 2937013f2181810606b2a799b05bda2849f3e369a20982a4138f0e0a55984ce4</p>", Encoding.GetEncoding(932))
+        basAutoUpdate.strUpdateURL = New Uri(strPage).AbsoluteUri
+        Dim strCaption As String = ""
+        Try
+            Assert.True(Check_Update())
+            File.WriteAllText(Path.ChangeExtension(strPage, ".exe"), "tampered")
+            Answer(Of Form)(Sub(box)
+                                strCaption = box.Text
+                                box.Close()
+                            End Sub, "MessageBoxForm")
+            Assert.Equal(1, Download_Update_File())
+            Assert.Equal("エラー発生", strCaption)
+            Assert.True(File.ReadAllBytes(strExe).SequenceEqual(bytHost))
+
+            File.WriteAllText(Path.ChangeExtension(strPage, ".exe"), "update")
+            Assert.Equal(0, Download_Update_File())
+            Assert.Equal("update", File.ReadAllText(strExe))
+        Finally
+            If Not File.ReadAllBytes(strExe).SequenceEqual(bytHost) Then File.WriteAllBytes(strExe, bytHost)
+            File.Delete(Get_AppPath2() & "/" & Get_AppExeName2() & ".old")
+        End Try
+    End Sub
 End Class
