@@ -137,7 +137,7 @@ Public Class MapTests
             Assert.Equal("update", File.ReadAllText(strExe))
         Finally
             If Not File.ReadAllBytes(strExe).SequenceEqual(bytHost) Then File.WriteAllBytes(strExe, bytHost)
-            File.Delete(Get_AppPath2() & "/" & Get_AppExeName2() & ".old")
+            File.Delete(Path.ChangeExtension(strExe, ".old"))
         End Try
     End Sub
 End Class
