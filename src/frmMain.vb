@@ -247,7 +247,7 @@ Public Class frmMain
 
             'MAP設定データの取得
             If blnMAPSettingIni = True Then
-                intRtn = CInt(intRtn = Get_Sys_MAP_INI())
+                intRtn = Get_Sys_MAP_INI()
             Else
                 intRtn = Get_Sys_MAP()
             End If
