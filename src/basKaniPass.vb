@@ -11,7 +11,7 @@ Module basKaniPass
     Public intPassHoushiki As Integer
     Public strMemberHP As String = ""
     Public intUserComplet As Integer = -1
-    Public intDedbugMode As Integer = 0
+    Public intDebugMode As Integer = 0
     Public strStartUpCommand As String = ""
 
     ''' <summary>

@@ -18,7 +18,7 @@ Public Class frmMain
 
         Dim intRtn As Integer
         Dim iGyou As Integer
-        Dim strPostal As String
+        Dim strAddress As String
 
         '現在の行を取得する
         iGyou = Me.dgvData.CurrentCellAddress.Y
@@ -26,10 +26,10 @@ Public Class frmMain
         If iGyou < 0 OrElse Me.dgvData.Rows(iGyou).Cells(12).Value Is Nothing Then
             Exit Sub
         End If
-        strPostal = Me.dgvData.Rows(iGyou).Cells(12).Value.ToString.Trim
+        strAddress = Me.dgvData.Rows(iGyou).Cells(12).Value.ToString.Trim
 
         '地図閲覧
-        intRtn = Show_MAP(strPostal)
+        intRtn = Show_MAP(strAddress)
 
     End Sub
 
@@ -226,7 +226,7 @@ Public Class frmMain
             ' only the other arguments.
             If strComma.Length > 0 AndAlso strComma.IndexOf("Debug55") >= 0 Then
                 intUserComplet = 1
-                intDedbugMode = 1
+                intDebugMode = 1
                 'コマンドライン引数を削除
                 strComma = strComma.Replace("Debug55", "").Trim
             End If
@@ -385,7 +385,7 @@ Public Class frmMain
         Dim intWkDay As Integer = 0
         Dim intCount1 As Integer = 0
         Dim intToutensu As Integer = 0
-        Dim dcmlTotaly As Decimal = 0
+        Dim dcmlTotalten As Decimal = 0
 
         Try
             'マウスポインタをビジー状態にする
@@ -477,15 +477,15 @@ Public Class frmMain
 
                         ' CDec raises an exception if totalten is NULL. The catch then shows the
                         ' message and leaves the rows filled so far.
-                        dcmlTotaly = CDec(NpgsqlDataRdr("totalten"))
-                        .Rows(iGyo).Cells(10).Value = dcmlTotaly
+                        dcmlTotalten = CDec(NpgsqlDataRdr("totalten"))
+                        .Rows(iGyo).Cells(10).Value = dcmlTotalten
 
                         .Rows(iGyo).Cells(11).Value = NpgsqlDataRdr("home_post").ToString.Trim
                         .Rows(iGyo).Cells(12).Value = NpgsqlDataRdr("home_adrs").ToString.Trim & NpgsqlDataRdr("home_banti").ToString.Trim
                         .Rows(iGyo).Cells(13).Value = NpgsqlDataRdr("home_tel1").ToString.Trim
 
                         intCount1 = intCount1 + 1
-                        intSum1 = intSum1 + dcmlTotaly
+                        intSum1 = intSum1 + dcmlTotalten
 
                         intCount = intCount + 1
 
