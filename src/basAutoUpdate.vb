@@ -35,12 +35,12 @@ Module basAutoUpdate
     Public Function Check_Update() As Boolean
         Dim strHTML As String
         Dim intResult As Integer
-        Dim strCurrent_Version As String = ""
-        Dim strUpdate_Version As String = String.Format("Ver-{0}", My.Application.Info.Version.ToString)
-        Dim strEndMark As Integer
+        Dim strPage_Version As String = ""
+        Dim strCurrent_Version As String = String.Format("Ver-{0}", My.Application.Info.Version.ToString)
+        Dim intEndMark As Integer
 
         intResult = 0
-        strEndMark = 0
+        intEndMark = 0
 
         Check_Update = False
 
@@ -54,15 +54,15 @@ Module basAutoUpdate
             '文字列を検索し、開始位置を返す。２つ目の引数で開始位置を指定している。  
             intResult = strHTML.IndexOf("Ver-", 0)
             If intResult >= 0 Then
-                strEndMark = strHTML.IndexOf(" は", intResult)
-                strCurrent_Version = strHTML.Substring(intResult, strEndMark - intResult)
+                intEndMark = strHTML.IndexOf(" は", intResult)
+                strPage_Version = strHTML.Substring(intResult, intEndMark - intResult)
             Else
                 Throw New Exception("更新ページに版数がありません。")
             End If
 
-            If strCurrent_Version <> strUpdate_Version Then
+            If strPage_Version <> strCurrent_Version Then
                 Check_Update = True
-                basAutoUpdate.strUpdate_Version = strCurrent_Version
+                basAutoUpdate.strUpdate_Version = strPage_Version
                 '更新ファイルのSHA256（16進64桁）
                 basAutoUpdate.strUpdate_SHA256 = RegularExpressions.Regex.Match(strHTML, "SHA256:\s*([0-9A-Fa-f]{64})").Groups(1).Value
             Else
@@ -78,7 +78,6 @@ Module basAutoUpdate
         Dim strAppPath As String
         Dim strAppName As String
         Dim strDLURL As String
-        Dim strDLFileName As String
         Dim strErrMsg As String
         Dim intRet As Integer = 0
 
