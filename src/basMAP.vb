@@ -7,7 +7,7 @@ Module basMAP
 
     Public strMAPExeName As String
 
-    Public strGooglMap_Par As String = "http://www.google.co.jp/maps?hl=ja&tab=wl&q="
+    Public strGoogleMap_Par As String = "http://www.google.co.jp/maps?hl=ja&tab=wl&q="
     Public strYahooMap_Par As String = "http://search.map.yahoo.co.jp/search?p="
     Public strBingMap_Par As String = "http://www.bing.com/maps/?where1="
 
@@ -17,7 +17,7 @@ Module basMAP
 
         If intMapType = 1 Then
             strMap_addr = System.Web.HttpUtility.UrlEncode(strWAdd)
-            strRet = strGooglMap_Par & strMap_addr
+            strRet = strGoogleMap_Par & strMap_addr
         ElseIf intMapType = 2 Then
             strMap_addr = System.Web.HttpUtility.UrlEncode(strWAdd)
             strRet = strYahooMap_Par & strMap_addr & "&ac=&gc="
@@ -87,7 +87,7 @@ Module basMAP
         Put_Sys_MAP_INI = intRet
     End Function
 
-    Public Function Show_MAP(Byval strWAdd As String) As Integer
+    Public Function Show_MAP(ByVal strWAdd As String) As Integer
         Dim ProcObj As Process
         Dim ErrMsg As String = ""
         Dim strMap_addr As String
@@ -103,7 +103,7 @@ Module basMAP
 
             If intMapType = 1 Then
                 strMap_addr = System.Web.HttpUtility.UrlEncode(strWAdd)
-                ProcObj.StartInfo.Arguments = strGooglMap_Par & strMap_addr
+                ProcObj.StartInfo.Arguments = strGoogleMap_Par & strMap_addr
             ElseIf intMapType = 2 Then
                 strMap_addr = System.Web.HttpUtility.UrlEncode(strWAdd)
                 ProcObj.StartInfo.Arguments = strYahooMap_Par & strMap_addr & "&ac=&gc="

@@ -35,7 +35,7 @@ Public Class MapTests
             strMAPExeName = strBrowser
             frm.dgvData.CurrentCell = frm.dgvData.Rows(1).Cells(0)
             frm.cmdMap.PerformClick()
-            Assert.Equal(strGooglMap_Par & System.Web.HttpUtility.UrlEncode("熊本市1-1"), Recorded_Args(strBrowser))
+            Assert.Equal(strGoogleMap_Par & System.Web.HttpUtility.UrlEncode("熊本市1-1"), Recorded_Args(strBrowser))
         Finally
             Close_Main(frm)
         End Try
