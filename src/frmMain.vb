@@ -371,20 +371,10 @@ Public Class frmMain
 
         Dim intRtn As Integer = 0
         Dim iGyo As Integer = 0
-        Dim iCol As Integer = 0
         Dim intCount As Integer = 0
-        Dim intTensu As Integer = 0
         Dim i As Integer = 0
-        Dim j As Integer = 0
-        Dim k As Integer = 0
         Dim intSum1 As Integer = 0
-        Dim intSum2 As Integer = 0
         Dim strWork As String
-        Dim strWk1 As String = ""
-        Dim intMsgBox As Integer = 0
-        Dim intWkDay As Integer = 0
-        Dim intCount1 As Integer = 0
-        Dim intToutensu As Integer = 0
         Dim dcmlTotalten As Decimal = 0
 
         Try
@@ -484,7 +474,6 @@ Public Class frmMain
                         .Rows(iGyo).Cells(12).Value = NpgsqlDataRdr("home_adrs").ToString.Trim & NpgsqlDataRdr("home_banti").ToString.Trim
                         .Rows(iGyo).Cells(13).Value = NpgsqlDataRdr("home_tel1").ToString.Trim
 
-                        intCount1 = intCount1 + 1
                         intSum1 = intSum1 + dcmlTotalten
 
                         intCount = intCount + 1
@@ -500,7 +489,7 @@ Public Class frmMain
                     .Rows(iGyo).Cells(1).Value = ""
                     .Rows(iGyo).Cells(2).Value = "　＜＜合計＞＞　"
                     .Rows(iGyo).Cells(3).Value = ""
-                    .Rows(iGyo).Cells(4).Value = "  " & intCount1.ToString & "件"
+                    .Rows(iGyo).Cells(4).Value = "  " & intCount.ToString & "件"
                     .Rows(iGyo).Cells(5).Value = ""
                     .Rows(iGyo).Cells(6).Value = ""
                     .Rows(iGyo).Cells(7).Value = ""
