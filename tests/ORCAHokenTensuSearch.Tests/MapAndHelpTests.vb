@@ -1,6 +1,6 @@
 Imports System.Text
 
-Public Class MapTests
+Public Class MapAndHelpTests
     Private ReadOnly strFolder As String = Path.Combine(Path.GetTempPath(), "ORCAHokenTensuSearch.Tests")
 
     ''' <summary>Writes an executable script strName in the test folder that records its arguments; returns its path.</summary>
