@@ -63,27 +63,21 @@ Public Class MapAndHelpTests
     <Fact>
     Public Sub Map_Settings_Are_Saved_And_Shown_Again()
         intMapType = 1 : strMAPExeName = ""
-        Answer(Of frmOptionMap)(Sub(f)
-                                    f.rdoBing.Checked = True
-                                    f.txtExeName.Text = "/usr/bin/firefox"
-                                    f.cmdOK.PerformClick()
-                                End Sub)
-        Using frm As New frmOptionMap
-            frm.ShowDialog()
-        End Using
+        Show_Answered(Of frmOptionMap)(Sub(f)
+                                           f.rdoBing.Checked = True
+                                           f.txtExeName.Text = "/usr/bin/firefox"
+                                           f.cmdOK.PerformClick()
+                                       End Sub)
         intMapType = 1 : strMAPExeName = ""
         Get_Sys_MAP_INI()
         Assert.Equal(3, intMapType)
         Assert.Equal("/usr/bin/firefox", strMAPExeName)
 
         Dim blnBing As Boolean
-        Answer(Of frmOptionMap)(Sub(f)
-                                    blnBing = f.rdoBing.Checked
-                                    f.cmdCancel.PerformClick()
-                                End Sub)
-        Using frm As New frmOptionMap
-            frm.ShowDialog()
-        End Using
+        Show_Answered(Of frmOptionMap)(Sub(f)
+                                           blnBing = f.rdoBing.Checked
+                                           f.cmdCancel.PerformClick()
+                                       End Sub)
         Assert.True(blnBing)
     End Sub
 
@@ -101,13 +95,10 @@ Public Class MapAndHelpTests
         Assert.False(Check_Update())
 
         Dim strShown As String = ""
-        Answer(Of frmAbout2)(Sub(f)
-                                 strShown = f.lblVersion.Text
-                                 f.cmdOK.PerformClick()
-                             End Sub)
-        Using frm As New frmAbout2
-            frm.ShowDialog()
-        End Using
+        Show_Answered(Of frmAbout2)(Sub(f)
+                                        strShown = f.lblVersion.Text
+                                        f.cmdOK.PerformClick()
+                                    End Sub)
         Assert.Contains(strVersion, strShown)
     End Sub
 

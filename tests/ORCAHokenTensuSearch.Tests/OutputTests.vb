@@ -88,28 +88,22 @@ Public Class OutputTests
     <Fact>
     Public Sub Options_Are_Saved_And_Shown_Again()
         strTokumeiMode = "0" : strDefaultPrinter = ""
-        Answer(Of frmOption)(Sub(f)
-                                 f.chkTokumei.Checked = True
-                                 f.cmbPrinter.Text = "PrinterA"
-                                 f.cmdOK.PerformClick()
-                             End Sub)
-        Using frm As New frmOption
-            frm.ShowDialog()
-        End Using
+        Show_Answered(Of frmOption)(Sub(f)
+                                        f.chkTokumei.Checked = True
+                                        f.cmbPrinter.Text = "PrinterA"
+                                        f.cmdOK.PerformClick()
+                                    End Sub)
         strTokumeiMode = "0" : strDefaultPrinter = ""
         Get_Sys()
         Assert.Equal("1", strTokumeiMode)
         Assert.Equal("PrinterA", strDefaultPrinter)
 
         Dim blnChecked As Boolean, strPrinter As String = ""
-        Answer(Of frmOption)(Sub(f)
-                                 blnChecked = f.chkTokumei.Checked
-                                 strPrinter = f.cmbPrinter.Text
-                                 f.cmdCancel.PerformClick()
-                             End Sub)
-        Using frm As New frmOption
-            frm.ShowDialog()
-        End Using
+        Show_Answered(Of frmOption)(Sub(f)
+                                        blnChecked = f.chkTokumei.Checked
+                                        strPrinter = f.cmbPrinter.Text
+                                        f.cmdCancel.PerformClick()
+                                    End Sub)
         strTokumeiMode = "0"
         Assert.True(blnChecked)
         Assert.Equal("PrinterA", strPrinter)

@@ -18,6 +18,14 @@ Module UiDriver
         AddHandler Application.Idle, handler
     End Sub
 
+    ''' <summary>Shows a new dialog of type T modally, with action run on it once it is open.</summary>
+    Public Sub Show_Answered(Of T As {Form, New})(ByVal action As Action(Of T))
+        Answer(action)
+        Using frm As New T
+            frm.ShowDialog()
+        End Using
+    End Sub
+
     ''' <summary>Starts the main window as the program does, through the trial gate's 試用 on a first start, on the stand-in database.</summary>
     Public Function Open_Main() As frmMain
         File.Delete(Get_INIPath())
