@@ -90,7 +90,6 @@ Module basMAP
     Public Function Show_MAP(ByVal strWAdd As String) As Integer
         Dim ProcObj As Process
         Dim ErrMsg As String = ""
-        Dim strMap_addr As String
 
         Show_MAP = 0
 
@@ -101,16 +100,7 @@ Module basMAP
             ProcObj.StartInfo.RedirectStandardOutput = False
             ProcObj.StartInfo.FileName = strMAPExeName
 
-            If intMapType = 1 Then
-                strMap_addr = System.Web.HttpUtility.UrlEncode(strWAdd)
-                ProcObj.StartInfo.Arguments = strGoogleMap_Par & strMap_addr
-            ElseIf intMapType = 2 Then
-                strMap_addr = System.Web.HttpUtility.UrlEncode(strWAdd)
-                ProcObj.StartInfo.Arguments = strYahooMap_Par & strMap_addr & "&ac=&gc="
-            ElseIf intMapType = 3 Then
-                strMap_addr = System.Web.HttpUtility.UrlEncode(strWAdd)
-                ProcObj.StartInfo.Arguments = strBingMap_Par & strMap_addr
-            End If
+            ProcObj.StartInfo.Arguments = Create_MAP_Par(strWAdd, intMapType)
 
             ProcObj.StartInfo.CreateNoWindow = True
             ProcObj.StartInfo.WindowStyle = ProcessWindowStyle.Normal
